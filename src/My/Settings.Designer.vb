@@ -10,6 +10,10 @@ Namespace My
     Partial Friend NotInheritable Class MySettings
         Inherits Global.System.Configuration.ApplicationSettingsBase
         
+        ''' <summary>
+        ''' Synchronized wraps the instance so that reading and writing settings from several
+        ''' threads is serialized on one lock.
+        ''' </summary>
         Private Shared defaultInstance As MySettings = CType(Global.System.Configuration.ApplicationSettingsBase.Synchronized(New MySettings()),MySettings)
         
 #Region "My.Settings Auto-Save Functionality"
@@ -20,6 +24,7 @@ Namespace My
 
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)> _
     Private Shared Sub AutoSaveSettings(ByVal sender As Global.System.Object, ByVal e As Global.System.EventArgs)
+        ' Settings are written at shutdown only when the application is set to save them on exit.
         If My.Application.SaveMySettingsOnExit Then
             My.Settings.Save()
         End If
@@ -31,6 +36,9 @@ Namespace My
             Get
                 
 #If _MyType = "WindowsForms" Then
+               ' The flag is checked again inside the lock, so two threads reading Default at once
+               ' attach the Shutdown handler only once. Without the second check, settings could
+               ' be saved twice at exit.
                If Not addedHandler Then
                     SyncLock addedHandlerLockObject
                         If Not addedHandler Then
@@ -52,6 +60,28 @@ Namespace My
         Public ReadOnly Property RecipeHolderDatabaseConnectionString() As String
             Get
                 Return CType(Me("RecipeHolderDatabaseConnectionString"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+        Public Property CurrentAccountId() As Integer
+            Get
+                Return CType(Me("CurrentAccountId"),Integer)
+            End Get
+            Set
+                Me("CurrentAccountId") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("CampusNETConnectionString"),  _
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString)>  _
+        Public ReadOnly Property Setting() As String
+            Get
+                Return CType(Me("Setting"),String)
             End Get
         End Property
     End Class

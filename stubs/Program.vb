@@ -1,0 +1,16 @@
+' The stand-in host: serves every stand-in on 127.0.0.1 at the addresses in App.config until it is stopped.
+Imports System.Configuration
+Imports WindowsApplication1.ServiceReference1
+
+Namespace Stubs
+
+    Public Module Program
+
+        Public Sub Main()
+            Dim settings = ConfigurationManager.AppSettings
+            OpenService(Of INordwindService)(New NordwindStub(), settings("NordwindAddress"))
+            Console.WriteLine("Stand-ins are listening; stop the process to end them.")
+            Threading.Thread.Sleep(Threading.Timeout.Infinite)
+        End Sub
+    End Module
+End Namespace
