@@ -9,6 +9,8 @@ Namespace Stubs
         Public Sub Main()
             Dim settings = ConfigurationManager.AppSettings
             OpenService(Of INordwindService)(New NordwindStub(), settings("NordwindAddress"))
+            OpenService(Of DataAccess.ServiceReference1.IUserServices)(New DataAccessUserServicesStub(), settings("DataAccessUserServicesAddress"))
+            OpenService(Of Matab_Managment.ServiceReference1.SendSoap)(New SmsStub(settings("SmsAccounts")), settings("SmsAddress"))
             Console.WriteLine("Stand-ins are listening; stop the process to end them.")
             Threading.Thread.Sleep(Threading.Timeout.Infinite)
         End Sub
