@@ -1,4 +1,6 @@
 ' Part of the stand-ins: opens one stand-in service object on BasicHttpBinding at an address.
+Imports System.Net
+Imports System.Net.Sockets
 Imports System.ServiceModel
 
 Namespace Stubs
@@ -14,6 +16,15 @@ Namespace Stubs
             host.AddServiceEndpoint(GetType(TContract), New BasicHttpBinding(), "")
             host.Open()
             Return host
+        End Function
+
+        ''' <summary>An address on a port of 127.0.0.1 that is free now, for a stand-in opened in-process.</summary>
+        Public Function FreeLocalAddress() As String
+            Dim listener As New TcpListener(IPAddress.Loopback, 0)
+            listener.Start()
+            Dim port = CType(listener.LocalEndpoint, IPEndPoint).Port
+            listener.Stop()
+            Return "http://127.0.0.1:" & port & "/"
         End Function
     End Module
 End Namespace

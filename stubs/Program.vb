@@ -12,6 +12,7 @@ Namespace Stubs
             OpenService(Of DataAccess.ServiceReference1.IUserServices)(New DataAccessUserServicesStub(), settings("DataAccessUserServicesAddress"))
             OpenService(Of Matab_Managment.ServiceReference1.SendSoap)(New SmsStub(settings("SmsAccounts")), settings("SmsAddress"))
             OpenService(Of RecipeHolder.ServiceReference1.IUserServices)(New RecipeHolderUserServicesStub(), settings("RecipeHolderUserServicesAddress"))
+            OpenService(Of INorthwindDataService)(New NorthwindDataStub(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "NorthwindCustomers.xml")), settings("NorthwindDataAddress"))
             Console.WriteLine("Stand-ins are listening; stop the process to end them.")
             Threading.Thread.Sleep(Threading.Timeout.Infinite)
         End Sub

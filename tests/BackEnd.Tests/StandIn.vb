@@ -1,5 +1,3 @@
-Imports System.Net
-Imports System.Net.Sockets
 Imports System.ServiceModel
 
 ' Opens a stand-in in-process on a free port of 127.0.0.1 for one test class.
@@ -10,17 +8,9 @@ Public Class StandIn(Of TContract)
     Private ReadOnly host As ServiceHost
 
     Public Sub New(ByVal service As Object)
-        Address = FreeAddress()
+        Address = Stubs.FreeLocalAddress()
         host = Stubs.OpenService(Of TContract)(service, Address)
     End Sub
-
-    Public Shared Function FreeAddress() As String
-        Dim listener As New TcpListener(IPAddress.Loopback, 0)
-        listener.Start()
-        Dim port = CType(listener.LocalEndpoint, IPEndPoint).Port
-        listener.Stop()
-        Return "http://127.0.0.1:" & port & "/"
-    End Function
 
     Public Function Endpoint() As EndpointAddress
         Return New EndpointAddress(Address)
