@@ -13,6 +13,9 @@ Namespace Stubs
             OpenService(Of Matab_Managment.ServiceReference1.SendSoap)(New SmsStub(settings("SmsAccounts")), settings("SmsAddress"))
             OpenService(Of RecipeHolder.ServiceReference1.IUserServices)(New RecipeHolderUserServicesStub(), settings("RecipeHolderUserServicesAddress"))
             OpenService(Of INorthwindDataService)(New NorthwindDataStub(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "NorthwindCustomers.xml")), settings("NorthwindDataAddress"))
+            Dim odata = {New ODataStub(settings("AutenticacioAddress"), "AutenticacioModel", GetType(CampusNET.ServiceReference1.AutenticacioEntities)),
+                         New ODataStub(settings("PhotoAddress"), "PhotoModel", GetType(SilverlightApplication10.ServiceReference1.PhotoEntities)),
+                         New ODataStub(settings("NorthwindAddress"), "NorthwindModel", GetType(AdoNetDataServices.ServiceReference1.NorthwindEntities))}
             Console.WriteLine("Stand-ins are listening; stop the process to end them.")
             Threading.Thread.Sleep(Threading.Timeout.Infinite)
         End Sub
