@@ -6,6 +6,9 @@ using DataDrivenSL.ServiceReference1;
 using Stubs;
 using Xunit;
 
+// Mono's configuration system is not safe to load from several threads at once, so the test classes run one after another.
+[assembly: CollectionBehavior(DisableTestParallelization = true)]
+
 public class NorthwindDataTests : IDisposable
 {
     private readonly ServiceHost host;

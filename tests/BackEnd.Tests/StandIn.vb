@@ -1,5 +1,8 @@
 Imports System.ServiceModel
 
+' Mono's configuration system is not safe to load from several threads at once, so the test classes run one after another.
+<Assembly: Xunit.CollectionBehavior(DisableTestParallelization:=True)>
+
 ' Opens a stand-in in-process on a free port of 127.0.0.1 for one test class.
 Public Class StandIn(Of TContract)
     Implements IDisposable
