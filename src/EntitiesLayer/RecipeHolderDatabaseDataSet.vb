@@ -9,7 +9,6 @@ Namespace EntitiesLayer
     ''' The tables of the recipe holder database as the user services carry them. Each table is
     ''' created with its columns and primary key by the constructor.
     ''' </summary>
-    <Global.System.Serializable()>  _
     Partial Public Class RecipeHolderDatabaseDataSet
         Inherits DataSet
 
@@ -85,7 +84,6 @@ Namespace EntitiesLayer
             table.Constraints.Add(table.TableName & "Key", table.Columns.Cast(Of DataColumn)().Take(keyCount).ToArray(), True)
         End Sub
 
-        <Global.System.Serializable()>  _
         Public Class AccountsDataTable
             Inherits DataTable
 
@@ -95,7 +93,6 @@ Namespace EntitiesLayer
             End Sub
         End Class
 
-        <Global.System.Serializable()>  _
         Public Class CoursesDataTable
             Inherits DataTable
 
@@ -105,7 +102,6 @@ Namespace EntitiesLayer
             End Sub
         End Class
 
-        <Global.System.Serializable()>  _
         Public Class CuisineTypesDataTable
             Inherits DataTable
 
@@ -115,7 +111,6 @@ Namespace EntitiesLayer
             End Sub
         End Class
 
-        <Global.System.Serializable()>  _
         Public Class FoodTypesDataTable
             Inherits DataTable
 
@@ -125,7 +120,6 @@ Namespace EntitiesLayer
             End Sub
         End Class
 
-        <Global.System.Serializable()>  _
         Public Class UnitMeasurementsDataTable
             Inherits DataTable
 
@@ -135,7 +129,6 @@ Namespace EntitiesLayer
             End Sub
         End Class
 
-        <Global.System.Serializable()>  _
         Public Class IngredientsDataTable
             Inherits DataTable
 
@@ -145,7 +138,6 @@ Namespace EntitiesLayer
             End Sub
         End Class
 
-        <Global.System.Serializable()>  _
         Public Class ViewIngredientsFoodTypesDataTable
             Inherits DataTable
 
@@ -158,7 +150,6 @@ Namespace EntitiesLayer
         ''' <summary>
         ''' RecipeId counts down from -1 for rows added here, until the service gives the new id.
         ''' </summary>
-        <Global.System.Serializable()>  _
         Public Class RecipesDataTable
             Inherits DataTable
 
@@ -171,7 +162,6 @@ Namespace EntitiesLayer
             End Sub
         End Class
 
-        <Global.System.Serializable()>  _
         Public Class RecipeIngredientsDataTable
             Inherits DataTable
 
