@@ -54,7 +54,8 @@ Namespace Stubs
                 End Try
                 Try
                     Handle(context)
-                Catch ex As XmlException
+                Catch ex As Exception
+                    ' A body that is no Atom entry must not end the loop that serves every later request.
                     Fail(context, 400, ex.Message)
                 End Try
             End While
