@@ -13,6 +13,11 @@ Public Class NordwindTests
         Return New KundenRecord With {.KuCode = code, .Firma = firma, .Kontaktperson = "Kontakt " & code, .Funktion = "Inhaber"}
     End Function
 
+    Private Sub AddTwoCustomers()
+        client.KundeEinfuegen(Kunde("ALFKI", "Alfreds"))
+        client.KundeEinfuegen(Kunde("BLAUS", "Blauer See"))
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         client.Abort()
         standIn.Dispose()
@@ -20,8 +25,7 @@ Public Class NordwindTests
 
     <Fact>
     Public Sub N1_AlleKundenLaden_ReturnsEveryCustomer()
-        client.KundeEinfuegen(Kunde("ALFKI", "Alfreds"))
-        client.KundeEinfuegen(Kunde("BLAUS", "Blauer See"))
+        AddTwoCustomers()
         Dim all = client.AlleKundenLaden()
         Assert.Equal({"ALFKI", "BLAUS"}, all.Select(Function(k) k.KuCode))
         Assert.Equal("Kontakt BLAUS", all(1).Kontaktperson)
@@ -29,24 +33,21 @@ Public Class NordwindTests
 
     <Fact>
     Public Sub N2_KundeEinfuegen_AddsTheCustomer_AndRefusesATakenCode()
-        client.KundeEinfuegen(Kunde("ALFKI", "Alfreds"))
-        client.KundeEinfuegen(Kunde("BLAUS", "Blauer See"))
+        AddTwoCustomers()
         Assert.Throws(Of FaultException)(Sub() client.KundeEinfuegen(Kunde("ALFKI", "Doppelt")))
         Assert.Equal({"Alfreds", "Blauer See"}, client.AlleKundenLaden().Select(Function(k) k.Firma))
     End Sub
 
     <Fact>
     Public Sub N3_KundeAktualisieren_ReplacesTheCustomerWithThatCode()
-        client.KundeEinfuegen(Kunde("ALFKI", "Alfreds"))
-        client.KundeEinfuegen(Kunde("BLAUS", "Blauer See"))
+        AddTwoCustomers()
         client.KundeAktualisieren(Kunde("BLAUS", "Blauer See Delikatessen"))
         Assert.Equal({"Alfreds", "Blauer See Delikatessen"}, client.AlleKundenLaden().Select(Function(k) k.Firma))
     End Sub
 
     <Fact>
     Public Sub N4_KundeLoeschen_RemovesOnlyThatCustomer()
-        client.KundeEinfuegen(Kunde("ALFKI", "Alfreds"))
-        client.KundeEinfuegen(Kunde("BLAUS", "Blauer See"))
+        AddTwoCustomers()
         client.KundeLoeschen("ALFKI")
         Assert.Equal({"BLAUS"}, client.AlleKundenLaden().Select(Function(k) k.KuCode))
     End Sub

@@ -21,6 +21,12 @@ Public Class SmsTests
         Return client.SendSms(user, password, [to], "0911", text, False, "", ids, status)
     End Function
 
+    Private Sub SendThreeToSara()
+        Send("ali", "pw", "One", "0922")
+        Send("ali", "pw", "Two", "0922")
+        Send("ali", "pw", "Three", "0922")
+    End Sub
+
     <Fact>
     Public Sub M1_SendSms_GivesEachRecipientAnIdAndStatus()
         Dim ids As ArrayOfLong = Nothing, status() As Byte = Nothing
@@ -49,9 +55,7 @@ Public Class SmsTests
 
     <Fact>
     Public Sub M4_GetInboxCount_CountsReadAndUnreadApart()
-        Send("ali", "pw", "One", "0922")
-        Send("ali", "pw", "Two", "0922")
-        Send("ali", "pw", "Three", "0922")
+        SendThreeToSara()
         client.getMessages("sara", "pw2", SmsStub.InboxLocation, "", 0, 1)
         Assert.Equal(2, client.GetInboxCount("sara", "pw2", False))
         Assert.Equal(1, client.GetInboxCount("sara", "pw2", True))
@@ -59,9 +63,7 @@ Public Class SmsTests
 
     <Fact>
     Public Sub M5_getMessages_PagesABoxBySender()
-        Send("ali", "pw", "One", "0922")
-        Send("ali", "pw", "Two", "0922")
-        Send("ali", "pw", "Three", "0922")
+        SendThreeToSara()
         Dim page = client.getMessages("sara", "pw2", SmsStub.InboxLocation, "0911", 1, 5)
         Assert.Equal({"Two", "Three"}, page.Select(Function(m) m.Text))
         Assert.All(page, Sub(m) Assert.False(m.IsRead))
