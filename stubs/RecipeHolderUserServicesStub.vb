@@ -71,7 +71,7 @@ Namespace Stubs
 
         Public Function saveRecipe(ByRef recipes As RecipeHolderDatabaseDataSet) As Boolean Implements IUserServices.saveRecipe
             Dim nextRecipeId = NextId(data.Recipes)
-            For Each recipe In recipes.Recipes.Rows.Cast(Of DataRow)().ToList()
+            For Each recipe In recipes.Recipes.Select("", "", DataViewRowState.Added)
                 For Each ingredient In IngredientRows(recipes, recipe).ToList()
                     ingredient("RecipeId") = nextRecipeId
                 Next
@@ -81,16 +81,19 @@ Namespace Stubs
             data.Merge(recipes.Recipes)
             data.Merge(recipes.RecipeIngredients)
             data.AcceptChanges()
+            recipes.AcceptChanges()
             Return True
         End Function
 
         Private Shared Function IngredientRows(ByVal recipeData As RecipeHolderDatabaseDataSet, ByVal recipe As DataRow) As IEnumerable(Of DataRow)
-            Return recipeData.RecipeIngredients.AsEnumerable().Where(Function(i) i("RecipeId").Equals(recipe("RecipeId")))
+            Return recipeData.RecipeIngredients.AsEnumerable().Where(Function(i) i.RowState <> DataRowState.Deleted AndAlso i("RecipeId").Equals(recipe("RecipeId")))
         End Function
 
-        ''' <summary>Puts the recipes, with their ingredient rows, into recipeData.</summary>
+        ''' <summary>Puts the recipes, with their ingredient rows, into recipeData in place of the ones it held.</summary>
         Private Sub Fill(ByRef recipeData As RecipeHolderDatabaseDataSet, ByVal recipes As IEnumerable(Of DataRow))
             If recipeData Is Nothing Then recipeData = New RecipeHolderDatabaseDataSet()
+            recipeData.RecipeIngredients.Clear()
+            recipeData.Recipes.Clear()
             Dim rows = recipes.ToList()
             recipeData.Merge(rows.Concat(rows.SelectMany(Function(r) IngredientRows(data, r))).ToArray())
         End Sub

@@ -44,6 +44,7 @@ Namespace Stubs
         Private Class Scheduled
             Public Request As ScheduleSmsRequestBody
             Public DueUtc As Date
+            Public Periods As Integer
         End Class
 
         Private ReadOnly accounts As New Dictionary(Of String, Account)
@@ -137,18 +138,20 @@ Namespace Stubs
                     item.DueUtc = Date.MaxValue
                 Else
                     While item.DueUtc <= Date.UtcNow
-                        item.DueUtc = NextTime(item.DueUtc, r.period)
+                        item.Periods += 1
+                        item.DueUtc = NextTime(r.scheduleDateTime.ToUniversalTime(), r.period, item.Periods)
                     End While
                 End If
             Next
         End Sub
 
-        Private Shared Function NextTime(ByVal time As Date, ByVal period As PeriodType) As Date
+        ''' <summary>The time that many periods after the first, so that a month or year that is shorter moves no later time.</summary>
+        Private Shared Function NextTime(ByVal first As Date, ByVal period As PeriodType, ByVal periods As Integer) As Date
             Select Case period
-                Case PeriodType.Daily : Return time.AddDays(1)
-                Case PeriodType.Weekly : Return time.AddDays(7)
-                Case PeriodType.Monthly : Return time.AddMonths(1)
-                Case Else : Return time.AddYears(1)
+                Case PeriodType.Daily : Return first.AddDays(periods)
+                Case PeriodType.Weekly : Return first.AddDays(7 * periods)
+                Case PeriodType.Monthly : Return first.AddMonths(periods)
+                Case Else : Return first.AddYears(periods)
             End Select
         End Function
     End Class

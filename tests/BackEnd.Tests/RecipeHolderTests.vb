@@ -108,6 +108,14 @@ Public Class RecipeHolderTests
         Dim ids = Column(recipes.Recipes, "RecipeId").Cast(Of Integer)().ToArray()
         Assert.True(ids.All(Function(id) id > 0) AndAlso ids.Distinct().Count() = 3)
         Assert.Equal(ids, Column(recipes.RecipeIngredients, "RecipeId").Cast(Of Integer)().ToArray())
+        ' The DataSet that came back, saved again with one recipe more and one ingredient row less, stores just those changes.
+        recipes.Recipes.Rows.Add(Nothing, "Pie", 45, 20, 200, "Bake.", "pie.jpg", 2, 1, recipes.Recipes.Rows(0)("AccountId"))
+        recipes.RecipeIngredients.Rows(0).Delete()
+        Assert.True(client.saveRecipe(recipes))
+        Dim found As RecipeHolderDatabaseDataSet = Nothing
+        client.searchRecipes(found, "", 0, 1000, 0, 0, 0)
+        Assert.Equal({"Leek soup", "Bread", "Cake", "Pie"}, Column(found.Recipes, "RecipeName"))
+        Assert.Equal({500D, 250D}, Column(found.RecipeIngredients, "Amount"))
     End Sub
 
     <Fact>
@@ -118,7 +126,6 @@ Public Class RecipeHolderTests
         Assert.Equal({"Leek soup", "Bread", "Cake"}, Column(found.Recipes, "RecipeName"))
         Assert.Equal(3, found.RecipeIngredients.Rows.Count)
         Dim bob = CInt(found.Recipes.Rows(1)("AccountId"))
-        found = Nothing
         client.searchRecipes(found, "a", 20, 100, 0, 0, bob)
         Assert.Equal({"Bread", "Cake"}, Column(found.Recipes, "RecipeName"))
         found = Nothing
