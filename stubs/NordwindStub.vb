@@ -1,5 +1,5 @@
-' Stand-in for the Nordwind customer service (contract INordwindService, src/My/Reference.vb).
-' Customers are held in memory by KuCode.
+' Stand-in for the Nordwind customer service (contract INordwindService,
+' src/WindowsApplication1/ServiceReference1). Customers are held in memory by KuCode.
 Imports System.ServiceModel
 Imports WindowsApplication1.ServiceReference1
 
